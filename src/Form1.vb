@@ -188,6 +188,8 @@ Public Class Form1
     End Sub
 
     Private Sub BtExit_Click(sender As Object, e As EventArgs) Handles BtExit.Click
+        ' End skips FormClosing, so the running task is closed here.
+        Taetigkeit_speichern("ENDE")
         End
     End Sub
 
