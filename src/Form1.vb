@@ -19,6 +19,9 @@ Public Class Form1
         Dim br As BinaryReader = New BinaryReader(fs)
         Dim count, i As Integer
         Aufgaben.Clear()
+        For i = 0 To xbutton.Count - 1
+            xbutton(i).Dispose()
+        Next
         xbutton.Clear()
         count = br.ReadInt32
         For i = 0 To count - 1
@@ -28,6 +31,7 @@ Public Class Form1
         br.Close()
         Exit Sub
 20:
+        If fs IsNot Nothing Then fs.Close()
         MsgBox("Keine Aufgaben oder Fehler")
     End Sub
 
@@ -105,6 +109,7 @@ Public Class Form1
         sr.Close()
         Exit Sub
 20:
+        If sr IsNot Nothing Then sr.Close()
         MsgBox("Keine Taetigkeiten oder Fehler")
     End Sub
 
@@ -129,7 +134,8 @@ Public Class Form1
             If t1 Is Nothing Then
                 Exit Do
             End If
-            ' An incomplete last record stops reading, and errors in this method pass silently.
+            ' An incomplete last record stops reading. A missing file passes silently, a faulty one
+            ' is shown.
             If t2 Is Nothing Then Exit Do
             If t3 Is Nothing Then Exit Do
             nachtrag.Add(New Taetigkeit(t1, t2))
@@ -146,7 +152,10 @@ Public Class Form1
         Next
         Exit Sub
 20:
-
+        If sr IsNot Nothing Then
+            sr.Close()
+            MsgBox("Nachtrag fehlerhaft")
+        End If
     End Sub
 
     Private Sub Form1_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter
