@@ -26,7 +26,7 @@ Public Class Form1
         count = br.ReadInt32
         For i = 0 To count - 1
             Aufgaben.Add(New Aufgabe(br.ReadString, br.ReadString, br.ReadInt32, br.ReadInt32))
-            xbutton.Add(New tbutton(Aufgaben(i).a, i))
+            xbutton.Add(New tbutton(Aufgaben(i).Bezeichnung, i))
         Next
         br.Close()
         Exit Sub
@@ -46,7 +46,7 @@ Public Class Form1
         count = Aufgaben.Count
         bw.Write(count)
         For i = 0 To count - 1
-            bw.Write(Aufgaben(i).a)
+            bw.Write(Aufgaben(i).Bezeichnung)
             bw.Write(Aufgaben(i).Arbeitgeber)
             bw.Write(Aufgaben(i).Verdienst)
             bw.Write(Aufgaben(i).Stundenpreis)
@@ -231,7 +231,7 @@ Public Class Form1
             For aindex = 0 To Aufgaben.Count - 1
                 ' Entries match by name, and only the first task with that name receives the
                 ' minutes.
-                If Aufgaben(aindex).a = Taetigkeiten(tindex).Aufgabe Then
+                If Aufgaben(aindex).Bezeichnung = Taetigkeiten(tindex).Aufgabe Then
                     ' Set from the first matching entry in list order. Corrections come after all
                     ' logged entries.
                     If Aufgaben(aindex).FruehstesDatum = Nothing Then

@@ -2,7 +2,7 @@ Public Class Form4
 
     Private Sub Form4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         For x As Integer = 0 To Form1.Aufgaben.Count - 1
-            lbAufgaben.Items.Add(Form1.Aufgaben(x).a)
+            lbAufgaben.Items.Add(Form1.Aufgaben(x).Bezeichnung)
         Next
     End Sub
 
@@ -33,7 +33,7 @@ Public Class Form4
         Dim aufgabe As Aufgabe = Form1.Aufgaben(lbAufgaben.SelectedIndex)
         ' Passed as a number, so it is written and read back by CDbl in the same culture.
         Stunden = CDbl(tbStunden.Text)
-        Form1.Taetigkeit_nachtrag(aufgabe.a, Stunden)
+        Form1.Taetigkeit_nachtrag(aufgabe.Bezeichnung, Stunden)
         Exit Sub
 20:
         MsgBox("Keine Aufgabe gewählt oder keine Zahl")

@@ -1,5 +1,5 @@
 Public Class Aufgabe
-    Public a As String
+    Public Bezeichnung As String
     Public Arbeitgeber As String
     Public Verdienst As Integer
     Public Stundenpreis As Integer
@@ -11,7 +11,7 @@ Public Class Aufgabe
     Public FruehstesDatum As Date
 
     Public Sub New(Aufgabe As String, Arbeitgeber As String, Optional Verdienst As Integer = 0, Optional Stundenpreis As Integer = 0)
-        a = Aufgabe
+        Bezeichnung = Aufgabe
         Me.Arbeitgeber = Arbeitgeber
         Me.Stundenpreis = Stundenpreis
         Me.Verdienst = Verdienst
@@ -20,8 +20,8 @@ Public Class Aufgabe
 End Class
 
 ''' <summary>
-''' The button text is logged as the task name, so it must equal Aufgabe.a for the report to match
-''' it.
+''' The button text is logged as the task name, so it must equal Aufgabe.Bezeichnung for the report
+''' to match it.
 ''' </summary>
 Public Class tbutton
     Inherits Button

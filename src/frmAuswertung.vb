@@ -11,10 +11,10 @@ Public Class frmAuswertung
 
         For x As Integer = 0 To Form1.Aufgaben.Count - 1
             ' Despite the names, aufgabenbezeichnung holds Arbeitgeber and arbeitgeberbezeichnung
-            ' holds .a, the value that also fills lbAufaben; the filters below compare them that
+            ' holds .Bezeichnung, the value that also fills lbAufaben; the filters below compare them that
             ' way.
             Dim aufgabenbezeichnung As String = Form1.Aufgaben(x).Arbeitgeber
-            Dim arbeitgeberbezeichnung As String = Form1.Aufgaben(x).a
+            Dim arbeitgeberbezeichnung As String = Form1.Aufgaben(x).Bezeichnung
 
             If vergleich(lbArbeitgeber.SelectedItem, aufgabenbezeichnung) Then
                 If vergleich(lbAufaben.SelectedItem, arbeitgeberbezeichnung) Then
@@ -71,7 +71,7 @@ Public Class frmAuswertung
         lbAufaben.Items.Add("*")
         lbArbeitgeber.Items.Add("*")
         For x As Integer = 0 To Form1.Aufgaben.Count - 1
-            lbAufaben.Items.Add(Form1.Aufgaben(x).a)
+            lbAufaben.Items.Add(Form1.Aufgaben(x).Bezeichnung)
             ' Clients are listed once each; tasks are not deduplicated.
             If Not lbArbeitgeber.Items.Contains(Form1.Aufgaben(x).Arbeitgeber) Then lbArbeitgeber.Items.Add(Form1.Aufgaben(x).Arbeitgeber)
         Next

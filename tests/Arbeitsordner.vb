@@ -26,7 +26,7 @@ Public MustInherit Class Arbeitsordner
         Using bw As New BinaryWriter(File.Create("Aufgaben.txt"))
             bw.Write(aufgaben.Length)
             For Each aufgabe As Aufgabe In aufgaben
-                bw.Write(aufgabe.a)
+                bw.Write(aufgabe.Bezeichnung)
                 bw.Write(aufgabe.Arbeitgeber)
                 bw.Write(aufgabe.Verdienst)
                 bw.Write(aufgabe.Stundenpreis)
