@@ -10,14 +10,11 @@ Public Class frmAuswertung
         ListBox1.Items.Add(" ")
 
         For x As Integer = 0 To Form1.Aufgaben.Count - 1
-            ' Despite the names, aufgabenbezeichnung holds Arbeitgeber and arbeitgeberbezeichnung
-            ' holds .Bezeichnung, the value that also fills lbAufaben; the filters below compare them that
-            ' way.
-            Dim aufgabenbezeichnung As String = Form1.Aufgaben(x).Arbeitgeber
-            Dim arbeitgeberbezeichnung As String = Form1.Aufgaben(x).Bezeichnung
+            Dim arbeitgeberbezeichnung As String = Form1.Aufgaben(x).Arbeitgeber
+            Dim aufgabenbezeichnung As String = Form1.Aufgaben(x).Bezeichnung
 
-            If vergleich(lbArbeitgeber.SelectedItem, aufgabenbezeichnung) Then
-                If vergleich(lbAufaben.SelectedItem, arbeitgeberbezeichnung) Then
+            If vergleich(lbArbeitgeber.SelectedItem, arbeitgeberbezeichnung) Then
+                If vergleich(lbAufaben.SelectedItem, aufgabenbezeichnung) Then
                     ' With no month chosen, item 0 (all months) is selected.
                     If lbMonat.SelectedItem Is Nothing Then lbMonat.SelectedItem = 0
                     Dim Arbeitszeitmonat As Double = Form1.Aufgaben(x).ArbeitszeitMonat(CInt(lbMonat.SelectedItem))
@@ -43,9 +40,9 @@ Public Class frmAuswertung
 
                     ' Tabs pad names under 9 characters by two and under 18 by one to align
                     ' columns.
-                    If Len(arbeitgeberbezeichnung) < 9 Then arbeitgeberbezeichnung = arbeitgeberbezeichnung & vbTab
-                    If Len(arbeitgeberbezeichnung) < 18 Then arbeitgeberbezeichnung = arbeitgeberbezeichnung & vbTab
-                    ListBox1.Items.Add(arbeitgeberbezeichnung & vbTab & aufgabenbezeichnung & vbTab & Arbeitszeitmonat & " h" & vbTab & Stundenpreis & " € p.h." & vbTab & Verdienst & " €" & vbTab & fruehstesDatum)
+                    If Len(aufgabenbezeichnung) < 9 Then aufgabenbezeichnung = aufgabenbezeichnung & vbTab
+                    If Len(aufgabenbezeichnung) < 18 Then aufgabenbezeichnung = aufgabenbezeichnung & vbTab
+                    ListBox1.Items.Add(aufgabenbezeichnung & vbTab & arbeitgeberbezeichnung & vbTab & Arbeitszeitmonat & " h" & vbTab & Stundenpreis & " € p.h." & vbTab & Verdienst & " €" & vbTab & fruehstesDatum)
                 End If
             End If
         Next
