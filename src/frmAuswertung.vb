@@ -50,11 +50,11 @@ Public Class frmAuswertung
         ListBox1.Items.Add("Gesamt Arbeitsstunden: " & Arbeitsstunden & " h" & vbTab & vbTab & "Gesamt Honorar: " & Honorar & "€")
     End Sub
 
-    Private Function vergleich(lbeich As Object, aueich As Object) As Boolean
+    Private Function vergleich(auswahl As Object, wert As Object) As Boolean
         ' No selection or "*" matches every entry.
-        If lbeich Is Nothing Or lbeich = "*" Then
+        If auswahl Is Nothing Or auswahl = "*" Then
             Return True
-        ElseIf lbeich = aueich Then
+        ElseIf auswahl = wert Then
             Return True
         End If
         Return False
