@@ -122,7 +122,6 @@ Public Class Form1
         Dim t1 As String
         Dim t2 As String
         Dim t3 As String
-        Dim tt As Double
         nachtrag.Clear()
         On Error GoTo 20
         sr = New StreamReader("Nachtrag.txt")
@@ -142,8 +141,7 @@ Public Class Form1
             index = nachtrag.Count - 1
             ' Converts hours to minutes, e.g. 1.5 gives 90. Dauer_Calc is not run for these
             ' entries.
-            tt = CDbl(t3) * 60
-            nachtrag(index).Dauer = tt
+            nachtrag(index).Dauer = CDbl(t3) * 60
             nachtrag(index).nachtrag = True
         Loop
         sr.Close()
