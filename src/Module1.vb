@@ -46,7 +46,7 @@ Public Class tbutton
 
     Sub mybutton_click()
         Form1.Taetigkeit_speichern(Me.Text)
-        Form1.lbinfo.Text = Me.text
+        Form1.lbinfo.Text = Me.Text
     End Sub
 
 End Class
